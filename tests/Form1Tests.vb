@@ -10,12 +10,62 @@ Public Class Form1Tests
         Using form As New ORManager.Form1()
             form.Show()
             Assert.False(form.btnConectar.Enabled)
-            For Each button As Button In CommandButtons(form)
-                Assert.False(button.Enabled, button.Text)
-            Next
+            Assert.All(CommandButtons(form), Sub(button) Assert.False(button.Enabled, button.Text))
             Assert.False(form.tmrTimer.Enabled)
             Assert.NotNull(form.LogoRalmeBex.Image)
             Assert.NotNull(form.Icon)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' The device stand-in's port is listed and preselected, and Connect becomes usable.
+    ''' </summary>
+    <Fact>
+    Public Sub SearchPortsPreselectsTheFirstPort()
+        Using form As New ORManager.Form1()
+            form.Show()
+            SearchPorts(form)
+            Assert.Contains("/dev/ttyUSB0", form.cboPuertos.Items.Cast(Of String)())
+            Assert.Equal(CStr(form.cboPuertos.Items.Item(0)), form.cboPuertos.Text)
+            Assert.True(form.btnConectar.Enabled)
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Connect opens the port in the combo box and enables the commands; pressed again, it undoes both.
+    ''' </summary>
+    <Fact>
+    Public Sub ConnectOpensThePortAndDisconnectClosesIt()
+        Using form As New ORManager.Form1()
+            form.Show()
+            SearchPorts(form)
+            form.cboPuertos.Text = "/dev/ttyUSB0"
+            form.btnConectar.PerformClick()
+            Assert.True(form.spPuertos.IsOpen)
+            Assert.Equal("Disconnect", form.btnConectar.Text)
+            Assert.True(form.tmrTimer.Enabled)
+            Assert.All(CommandButtons(form), Sub(button) Assert.True(button.Enabled, button.Text))
+            form.btnConectar.PerformClick()
+            Assert.False(form.spPuertos.IsOpen)
+            Assert.Equal("Connect", form.btnConectar.Text)
+            Assert.False(form.tmrTimer.Enabled)
+            Assert.All(CommandButtons(form), Sub(button) Assert.False(button.Enabled, button.Text))
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Presses Search Ports; a timer closes the message box it shows, as a user would.
+    ''' </summary>
+    Private Shared Sub SearchPorts(ByVal form As ORManager.Form1)
+        Using dismiss As New Timer()
+            dismiss.Interval = 100
+            AddHandler dismiss.Tick, Sub()
+                                         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                             If open IsNot form Then open.Close()
+                                         Next
+                                     End Sub
+            dismiss.Start()
+            form.btnDeterminarConexion.PerformClick()
         End Using
     End Sub
 
