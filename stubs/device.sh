@@ -9,9 +9,6 @@ port=/dev/ttyUSB0
     gcc -shared -fPIC -o "$here/modemlines.so" "$here/modemlines.c" -ldl || exit 1
 socat PTY,link=$port,raw,echo=0 EXEC:cat &
 device=$!
+trap 'kill $device' EXIT
 for _ in $(seq 50); do [ -e $port ] && break; sleep 0.1; done
 LD_PRELOAD="$here/modemlines.so" "$@"
-status=$?
-kill $device
-wait $device 2>/dev/null
-exit $status
