@@ -135,7 +135,7 @@ Public Class Form1
         ' ReadExisting returns only what has already arrived. With the 10 ms interval, one reply
         ' can be split across several ticks, and each tick replaces the text box, so only the
         ' latest chunk stays visible.
-        strBufferIn = spPuertos.ReadExisting()
+        If spPuertos.BytesToRead > 0 Then strBufferIn = spPuertos.ReadExisting()
         If strBufferIn <> "" Then
             txtBufferIn.Text = strBufferIn
             strBufferIn = ""

@@ -54,6 +54,31 @@ Public Class Form1Tests
     End Sub
 
     ''' <summary>
+    ''' Connected to the stand-in, which sends back each byte, every button's character shows in the
+    ''' text box before the next button is pressed.
+    ''' </summary>
+    <Fact>
+    Public Sub EachCommandButtonSendsItsCharacterAndTheReplyShows()
+        Using form As New ORManager.Form1()
+            form.Show()
+            SearchPorts(form)
+            form.cboPuertos.Text = "/dev/ttyUSB0"
+            form.btnConectar.PerformClick()
+            Dim buttons As Button() = CommandButtons(form)
+            Dim commands As String = "0123456789abcdefgh"
+            For index As Integer = 0 To buttons.Length - 1
+                ' The poll timer ticks a few times with nothing to read, as it does while a user waits.
+                form.txtBufferIn.Text = ""
+                PumpUntil(Date.Now.AddMilliseconds(50), Function() False)
+                buttons(index).PerformClick()
+                PumpUntil(Date.Now.AddSeconds(5), Function() form.txtBufferIn.Text <> "")
+                Assert.Equal(commands(index).ToString(), form.txtBufferIn.Text)
+            Next
+            form.btnConectar.PerformClick()
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Presses Search Ports; a timer closes the message box it shows, as a user would.
     ''' </summary>
     Private Shared Sub SearchPorts(ByVal form As ORManager.Form1)
@@ -67,6 +92,12 @@ Public Class Form1Tests
             dismiss.Start()
             form.btnDeterminarConexion.PerformClick()
         End Using
+    End Sub
+
+    Private Shared Sub PumpUntil(ByVal deadline As Date, ByVal done As Func(Of Boolean))
+        Do Until done() OrElse Date.Now >= deadline
+            Application.DoEvents()
+        Loop
     End Sub
 
     Private Shared Function CommandButtons(ByVal form As ORManager.Form1) As Button()
