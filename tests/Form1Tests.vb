@@ -38,9 +38,7 @@ Public Class Form1Tests
     Public Sub ConnectOpensThePortAndDisconnectClosesIt()
         Using form As New ORManager.Form1()
             form.Show()
-            SearchPorts(form)
-            form.cboPuertos.Text = "/dev/ttyUSB0"
-            form.btnConectar.PerformClick()
+            ConnectToTheStandIn(form)
             Assert.True(form.spPuertos.IsOpen)
             Assert.Equal("Disconnect", form.btnConectar.Text)
             Assert.True(form.tmrTimer.Enabled)
@@ -61,9 +59,7 @@ Public Class Form1Tests
     Public Sub EachCommandButtonSendsItsCharacterAndTheReplyShows()
         Using form As New ORManager.Form1()
             form.Show()
-            SearchPorts(form)
-            form.cboPuertos.Text = "/dev/ttyUSB0"
-            form.btnConectar.PerformClick()
+            ConnectToTheStandIn(form)
             Dim buttons As Button() = CommandButtons(form)
             Dim commands As String = "0123456789abcdefgh"
             For index As Integer = 0 To buttons.Length - 1
@@ -92,6 +88,15 @@ Public Class Form1Tests
             dismiss.Start()
             form.btnDeterminarConexion.PerformClick()
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' Searches the ports, names the device stand-in's port in the combo box and presses Connect.
+    ''' </summary>
+    Private Shared Sub ConnectToTheStandIn(ByVal form As ORManager.Form1)
+        SearchPorts(form)
+        form.cboPuertos.Text = "/dev/ttyUSB0"
+        form.btnConectar.PerformClick()
     End Sub
 
     Private Shared Sub PumpUntil(ByVal deadline As Date, ByVal done As Func(Of Boolean))
