@@ -46,8 +46,9 @@ Public Class Form1
             btnConectar.Enabled = True
         Else
             MessageBox.Show("No USB found")
-            ' The same controls are disabled here as in Load, so a failed search leaves the form
-            ' in its starting state.
+            ' The same controls are disabled here as in Load, and an open port is closed, so a
+            ' failed search leaves the form in its starting state.
+            btnConectar.Text = "Connect"
             btnConectar.Enabled = False
             btnEnviarDato.Enabled = False
             btnRightOff.Enabled = False
@@ -67,6 +68,8 @@ Public Class Form1
             btnAccessory2Off.Enabled = False
             btnAllOn.Enabled = False
             btnAllOff.Enabled = False
+            tmrTimer.Enabled = False
+            spPuertos.Close()
             cboPuertos.Items.Clear()
             ' The blank spaces overwrite any port name left in the combo text, so a stale name is
             ' not reused.
@@ -78,8 +81,15 @@ Public Class Form1
         ' match the designer text exactly. Any other caption makes a click do nothing.
         If btnConectar.Text = "Connect" Then
             ' The combo text can be typed by hand, so the port name is whatever is shown there,
-            ' not only a listed port.
-            spPuertos.PortName = cboPuertos.Text
+            ' not only a listed port. It is opened before anything shows it connected, so a busy or
+            ' missing port leaves the form as it was.
+            Try
+                spPuertos.PortName = cboPuertos.Text
+                spPuertos.Open()
+            Catch ex As Exception
+                MessageBox.Show(ex.Message)
+                Exit Sub
+            End Try
             btnConectar.Text = "Disconnect"
             btnEnviarDato.Enabled = True
             btnRightOff.Enabled = True
@@ -99,10 +109,7 @@ Public Class Form1
             btnAccessory2Off.Enabled = True
             btnAllOn.Enabled = True
             btnAllOff.Enabled = True
-            ' The timer ticks on the UI thread, so no tick runs until this handler returns, and by
-            ' then Open has already run.
             tmrTimer.Enabled = True
-            spPuertos.Open()
         ElseIf btnConectar.Text = "Disconnect" Then
             btnConectar.Text = "Connect"
             btnEnviarDato.Enabled = False
@@ -139,8 +146,6 @@ Public Class Form1
         If strBufferIn <> "" Then
             txtBufferIn.Text = strBufferIn
             strBufferIn = ""
-            ' Bytes that arrive between the read and this discard are dropped without being shown.
-            spPuertos.DiscardInBuffer()
         End If
     End Sub
     Private Sub btnEnviarDato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnviarDato.Click

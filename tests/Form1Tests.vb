@@ -33,11 +33,19 @@ Public Class Form1Tests
 
     ''' <summary>
     ''' Connect opens the port in the combo box and enables the commands; pressed again, it undoes both.
+    ''' A name typed by hand that no port has leaves the form as it was.
     ''' </summary>
     <Fact>
     Public Sub ConnectOpensThePortAndDisconnectClosesIt()
         Using form As New ORManager.Form1()
             form.Show()
+            SearchPorts(form)
+            form.cboPuertos.Text = "/dev/ttyNONE"
+            PressClosingMessages(form, form.btnConectar)
+            Assert.False(form.spPuertos.IsOpen)
+            Assert.Equal("Connect", form.btnConectar.Text)
+            Assert.False(form.tmrTimer.Enabled)
+            Assert.All(CommandButtons(form), Sub(button) Assert.False(button.Enabled, button.Text))
             ConnectToTheStandIn(form)
             Assert.True(form.spPuertos.IsOpen)
             Assert.Equal("Disconnect", form.btnConectar.Text)
@@ -74,10 +82,14 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    ''' <summary>
-    ''' Presses Search Ports; a timer closes the message box it shows, as a user would.
-    ''' </summary>
     Private Shared Sub SearchPorts(ByVal form As ORManager.Form1)
+        PressClosingMessages(form, form.btnDeterminarConexion)
+    End Sub
+
+    ''' <summary>
+    ''' Presses the button; a timer closes any message box it shows, as a user would.
+    ''' </summary>
+    Private Shared Sub PressClosingMessages(ByVal form As ORManager.Form1, ByVal button As Button)
         Using dismiss As New Timer()
             dismiss.Interval = 100
             AddHandler dismiss.Tick, Sub()
@@ -86,7 +98,7 @@ Public Class Form1Tests
                                          Next
                                      End Sub
             dismiss.Start()
-            form.btnDeterminarConexion.PerformClick()
+            button.PerformClick()
         End Using
     End Sub
 
