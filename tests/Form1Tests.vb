@@ -42,20 +42,14 @@ Public Class Form1Tests
             SearchPorts(form)
             form.cboPuertos.Text = "/dev/ttyNONE"
             PressClosingMessages(form, form.btnConectar)
-            Assert.False(form.spPuertos.IsOpen)
-            Assert.Equal("Connect", form.btnConectar.Text)
-            Assert.False(form.tmrTimer.Enabled)
-            Assert.All(CommandButtons(form), Sub(button) Assert.False(button.Enabled, button.Text))
+            AssertDisconnected(form)
             ConnectToTheStandIn(form)
             Assert.True(form.spPuertos.IsOpen)
             Assert.Equal("Disconnect", form.btnConectar.Text)
             Assert.True(form.tmrTimer.Enabled)
             Assert.All(CommandButtons(form), Sub(button) Assert.True(button.Enabled, button.Text))
             form.btnConectar.PerformClick()
-            Assert.False(form.spPuertos.IsOpen)
-            Assert.Equal("Connect", form.btnConectar.Text)
-            Assert.False(form.tmrTimer.Enabled)
-            Assert.All(CommandButtons(form), Sub(button) Assert.False(button.Enabled, button.Text))
+            AssertDisconnected(form)
         End Using
     End Sub
 
@@ -109,6 +103,16 @@ Public Class Form1Tests
         SearchPorts(form)
         form.cboPuertos.Text = "/dev/ttyUSB0"
         form.btnConectar.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' The port is closed, the button offers Connect, and the poll timer and the commands are off.
+    ''' </summary>
+    Private Shared Sub AssertDisconnected(ByVal form As ORManager.Form1)
+        Assert.False(form.spPuertos.IsOpen)
+        Assert.Equal("Connect", form.btnConectar.Text)
+        Assert.False(form.tmrTimer.Enabled)
+        Assert.All(CommandButtons(form), Sub(button) Assert.False(button.Enabled, button.Text))
     End Sub
 
     Private Shared Sub PumpUntil(ByVal deadline As Date, ByVal done As Func(Of Boolean))
