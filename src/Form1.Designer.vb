@@ -26,7 +26,7 @@ Partial Class Form1
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Form1))
         Me.btnDeterminarConexion = New System.Windows.Forms.Button()
         Me.btnConectar = New System.Windows.Forms.Button()
-        Me.btnEnviarDato = New System.Windows.Forms.Button()
+        Me.btnRightOn = New System.Windows.Forms.Button()
         Me.cboPuertos = New System.Windows.Forms.ComboBox()
         Me.txtBufferIn = New System.Windows.Forms.TextBox()
         Me.tmrTimer = New System.Windows.Forms.Timer(Me.components)
@@ -70,14 +70,14 @@ Partial Class Form1
         Me.btnConectar.Text = "Connect"
         Me.btnConectar.UseVisualStyleBackColor = True
         '
-        'btnEnviarDato
+        'btnRightOn
         '
-        Me.btnEnviarDato.Location = New System.Drawing.Point(23, 120)
-        Me.btnEnviarDato.Name = "btnEnviarDato"
-        Me.btnEnviarDato.Size = New System.Drawing.Size(121, 23)
-        Me.btnEnviarDato.TabIndex = 2
-        Me.btnEnviarDato.Text = "Right On"
-        Me.btnEnviarDato.UseVisualStyleBackColor = True
+        Me.btnRightOn.Location = New System.Drawing.Point(23, 120)
+        Me.btnRightOn.Name = "btnRightOn"
+        Me.btnRightOn.Size = New System.Drawing.Size(121, 23)
+        Me.btnRightOn.TabIndex = 2
+        Me.btnRightOn.Text = "Right On"
+        Me.btnRightOn.UseVisualStyleBackColor = True
         '
         'cboPuertos
         '
@@ -287,7 +287,7 @@ Partial Class Form1
         Me.Controls.Add(Me.btnRightOff)
         Me.Controls.Add(Me.txtBufferIn)
         Me.Controls.Add(Me.cboPuertos)
-        Me.Controls.Add(Me.btnEnviarDato)
+        Me.Controls.Add(Me.btnRightOn)
         Me.Controls.Add(Me.btnConectar)
         Me.Controls.Add(Me.btnDeterminarConexion)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -300,7 +300,7 @@ Partial Class Form1
     End Sub
     Friend WithEvents btnDeterminarConexion As System.Windows.Forms.Button
     Friend WithEvents btnConectar As System.Windows.Forms.Button
-    Friend WithEvents btnEnviarDato As System.Windows.Forms.Button
+    Friend WithEvents btnRightOn As System.Windows.Forms.Button
     Friend WithEvents cboPuertos As System.Windows.Forms.ComboBox
     Friend WithEvents txtBufferIn As System.Windows.Forms.TextBox
     Friend WithEvents spPuertos As System.IO.Ports.SerialPort

@@ -9,7 +9,7 @@ Public Class Form1
         StrBufferOut = ""
         strBufferIn = ""
         btnConectar.Enabled = False
-        btnEnviarDato.Enabled = False
+        btnRightOn.Enabled = False
         btnRightOff.Enabled = False
         btnLeftOn.Enabled = False
         btnLeftOff.Enabled = False
@@ -50,7 +50,7 @@ Public Class Form1
             ' failed search leaves the form in its starting state.
             btnConectar.Text = "Connect"
             btnConectar.Enabled = False
-            btnEnviarDato.Enabled = False
+            btnRightOn.Enabled = False
             btnRightOff.Enabled = False
             btnLeftOn.Enabled = False
             btnLeftOff.Enabled = False
@@ -91,7 +91,7 @@ Public Class Form1
                 Exit Sub
             End Try
             btnConectar.Text = "Disconnect"
-            btnEnviarDato.Enabled = True
+            btnRightOn.Enabled = True
             btnRightOff.Enabled = True
             btnLeftOn.Enabled = True
             btnLeftOff.Enabled = True
@@ -112,7 +112,7 @@ Public Class Form1
             tmrTimer.Enabled = True
         ElseIf btnConectar.Text = "Disconnect" Then
             btnConectar.Text = "Connect"
-            btnEnviarDato.Enabled = False
+            btnRightOn.Enabled = False
             btnRightOff.Enabled = False
             btnLeftOn.Enabled = False
             btnLeftOff.Enabled = False
@@ -148,12 +148,12 @@ Public Class Form1
             strBufferIn = ""
         End If
     End Sub
-    Private Sub btnEnviarDato_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnviarDato.Click
+    Private Sub btnRightOn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRightOn.Click
         ' Unsent bytes are dropped first, so a quick second click sends only its own character and
         ' not a queued earlier one.
         spPuertos.DiscardOutBuffer()
-        ' This button is captioned "Right On". The command set is one character per button: 0 to
-        ' 9, then a to h, in the order the buttons appear.
+        ' The command set is one character per button: 0 to 9, then a to h, in the order the
+        ' buttons appear.
         StrBufferOut = "0"
         spPuertos.Write(StrBufferOut)
     End Sub

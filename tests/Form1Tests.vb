@@ -122,7 +122,7 @@ Public Class Form1Tests
     End Sub
 
     Private Shared Function CommandButtons(ByVal form As ORManager.Form1) As Button()
-        Return New Button() {form.btnEnviarDato, form.btnRightOff, form.btnLeftOn, form.btnLeftOff,
+        Return New Button() {form.btnRightOn, form.btnRightOff, form.btnLeftOn, form.btnLeftOff,
             form.btnBackOn, form.btnBackOff, form.btnPlatformOn, form.btnPlatformOff, form.btnWarmOn,
             form.btnWarmOff, form.btnFanOn, form.btnFanOff, form.btnAccessory1On, form.btnAccessory1Off,
             form.btnAccessory2On, form.btnAccessory2Off, form.btnAllOn, form.btnAllOff}
